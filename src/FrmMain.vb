@@ -37,9 +37,10 @@ Public Class FrmMain
             cn.Open()
             decl.rostoApuramento = Ler(Of rostoApuramentoSectionType)(cn, "rostoApuramento").FirstOrDefault()
             decl.rostoDesenvolvimento = Ler(Of rostoDesenvolvimentoSectionType)(cn, "rostoDesenvolvimento").FirstOrDefault()
-            decl.regularizacoes = Ler(Of regularizacoesRelacaoOperacoesSujPassivosNacionaisItemType)(cn, "regularizacoes")
+            Dim itens = Ler(Of regularizacoesRelacaoOperacoesSujPassivosNacionaisItemType)(cn, "regularizacoes")
+            If itens.Count > 0 Then decl.regularizacoes = itens
         End Using
-        If decl.rostoApuramento Is Nothing AndAlso decl.rostoDesenvolvimento Is Nothing AndAlso decl.regularizacoes.Count = 0 Then Return False
+        If decl.rostoApuramento Is Nothing AndAlso decl.rostoDesenvolvimento Is Nothing AndAlso decl.regularizacoes Is Nothing Then Return False
         Using fs As FileStream = File.Create(caminho)
             Dim xs As New XmlSerializer(GetType(dpiva))
             xs.Serialize(fs, decl)
