@@ -50,7 +50,9 @@ Module Servidor
                     Select Case tipo
                         Case &H12 : Enviar(rede, PreLogin())
                         Case &H10 : Enviar(rede, Login(msg))
-                        Case &H1 : Enviar(rede, Executar(Encoding.Unicode.GetString(msg, SaltarCabecalhos(msg), msg.Length - SaltarCabecalhos(msg)), Nothing, &HFD))
+                        Case &H1
+                            Dim inicio = SaltarCabecalhos(msg)
+                            Enviar(rede, Executar(Encoding.Unicode.GetString(msg, inicio, msg.Length - inicio), Nothing, &HFD))
                         Case &H3 : Enviar(rede, Rpc(msg))
                     End Select
                 Loop
@@ -152,6 +154,7 @@ Module Servidor
         Return Encoding.Unicode.GetString(b)
     End Function
 
+    ' Where a batch or RPC starts: after ALL_HEADERS, whose first 4 bytes give its length.
     Private Function SaltarCabecalhos(ByVal msg As Byte()) As Integer
         Return BitConverter.ToInt32(msg, 0)
     End Function
