@@ -6,18 +6,14 @@ Module Arranque
 
         Dim sVersao As String = ""
         Dim oCol As New ArrayList
-        Dim strParam As String
 
         Dim versao As System.Version = My.Application.Info.Version
         sVersao = versao.Major & "." & versao.Minor & "." & versao.Build
-        versao = Nothing
-        strParam = ""
         Try
 
 
             For i = 0 To My.Application.CommandLineArgs.Count - 1
                 oCol.Add(My.Application.CommandLineArgs.Item(i))
-                strParam += "/" & My.Application.CommandLineArgs.Item(i)
             Next
 
 
