@@ -53,7 +53,7 @@ Module Arranque
 
             ' The marker file is written before the main window opens and deleted after
             ' Application.Run returns, that is, once the main form has closed.
-            Dim caminho As String = My.Application.Info.DirectoryPath & "\" & "iva.txt"
+            Dim caminho As String = My.Application.Info.DirectoryPath & "\iva.txt"
 
             Dim sw As StreamWriter = File.CreateText(caminho)
             sw.WriteLine("ENTRADA")
